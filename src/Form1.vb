@@ -77,10 +77,10 @@ Public Class Form1
                                         If Buffer(ReadPos) = SeekArray(9) Then 'Art-Net
                                             ReadPos = ReadPos + 1
                                             If Buffer(ReadPos) = SeekArray(10) Then 'Art-Net
-                                                ReadPos = ReadPos + 6
+                                                ReadPos = ReadPos + 7
                                                 AnzFrames = AnzFrames + 1
-                                                DMXLengthL = Buffer(ReadPos)  'Länge des Frames
-                                                DMXLengthH = Buffer(ReadPos + 1)   'Länge des Frames
+                                                DMXLengthH = Buffer(ReadPos)  'Länge des Frames
+                                                DMXLengthL = Buffer(ReadPos + 1)   'Länge des Frames
                                                 DMX_Lenth = 256 * DMXLengthH + DMXLengthL
                                                 ReadPos = ReadPos + 2
                                                 ReadPos = ReadPos + DMX_Lenth 'Adresse des ersten Bytes nach diesem Frame
@@ -602,12 +602,12 @@ Public Class Form1
                     Next
 
                     If CBSmart.Checked Then
-                        If Fix(ByteCounter / 0.3 - Fix((ByteCounter - 4) / 3) * 10) = 3 Then
+                        If Fix((ByteCounter - 4) / 0.3 - Fix((ByteCounter - 4) / 3) * 10) = 3 Then
                             FrameBuffer(ByteCounter) = 0
                             FrameBuffer(ByteCounter + 1) = 0
                             ByteCounter = ByteCounter + 2
                         End If
-                        If Fix(ByteCounter / 0.3 - Fix((ByteCounter - 4) / 3) * 10) = 6 Then
+                        If Fix((ByteCounter - 4) / 0.3 - Fix((ByteCounter - 4) / 3) * 10) = 6 Then
                             FrameBuffer(ByteCounter) = 0
                             ByteCounter = ByteCounter + 1
                         End If
