@@ -4,13 +4,6 @@ Public Class JobTests
 
     Private Shared ReadOnly Px1 As Color = Color.FromArgb(200, 150, 100)
 
-    ''' <summary>Reads frames of RGB pixels as a TP2 file, through Read TP2 RGB File.</summary>
-    Private Shared Function Loaded(ParamArray frames As Byte()()) As Form1
-        Dim f = Shown()
-        Read(f, TempFile("show.TP2", Tpm2(frames)), f.BtnReadTP2RGB)
-        Return f
-    End Function
-
     ''' <summary>n frames of two pixels; frame k is (k, 2k, 3k) twice.</summary>
     Private Shared Function Frames(n As Integer) As Byte()()
         Return Enumerable.Range(1, n).Select(Function(k) Bytes(6, Function(i) k * (i Mod 3 + 1))).ToArray()

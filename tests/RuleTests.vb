@@ -4,8 +4,7 @@ Public Class RuleTests
 
     <Fact>
     Sub WriteAppliesSmartRGBWThenTheLEDLimitThenOutputGamma()
-        Dim f = Shown()
-        Read(f, TempFile("show.TP2", Tpm2({200, 150, 100, 10, 20, 30})), f.BtnReadTP2RGB)
+        Dim f = Loaded({200, 150, 100, 10, 20, 30})
         f.DstFile.Text = TempFile("out.TP2")
         Dim written = Function()
                           Answering("OK", Sub() f.BtnWrite.PerformClick())
@@ -28,10 +27,9 @@ Public Class RuleTests
 
     <Fact>
     Sub FrameViewKeepsColumnsWashesOutPastTheLimitAndFollowsGammaAndSnake()
-        Dim f = Shown()
         Dim px = Enumerable.Range(0, 10).Select(Function(i) Color.FromArgb(20 * i + 2, 128, 254 - 20 * i)).ToArray()
         Dim payload = px.SelectMany(Function(c) New Byte() {c.R, c.G, c.B}).ToArray()
-        Read(f, TempFile("show.TP2", Tpm2(payload)), f.BtnReadTP2RGB)
+        Dim f = Loaded(payload)
         f.AnzSpalten.Text = "100"
         Raise(f.AnzSpalten, "Leave")
         Assert.Equal("64", f.AnzSpalten.Text)
@@ -63,8 +61,7 @@ Public Class RuleTests
 
     <Fact>
     Sub LivePreviewOnAPortThatCannotBeOpenedSaysSoAndGivesTheButtonsBack()
-        Dim f = Shown()
-        Read(f, TempFile("show.TP2", Tpm2({1, 2, 3, 4, 5, 6})), f.BtnReadTP2RGB)
+        Dim f = Loaded({1, 2, 3, 4, 5, 6})
         ' A port that was listed and is gone when Start is clicked.
         f.CBComPorts.Items.Add("/dev/ttyACM-gone")
         f.CBComPorts.SelectedItem = "/dev/ttyACM-gone"

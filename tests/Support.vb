@@ -70,6 +70,13 @@ Module Support
         button.PerformClick()
     End Sub
 
+    ''' <summary>Reads frames of RGB pixels as a TP2 file, through Read TP2 RGB File.</summary>
+    Function Loaded(ParamArray frames As Byte()()) As Form1
+        Dim f = Shown()
+        Read(f, TempFile("show.TP2", Tpm2(frames)), f.BtnReadTP2RGB)
+        Return f
+    End Function
+
     ''' <summary>The colour on screen in the middle of a field of the frame view (column and row from 1).</summary>
     Function Field(f As Form1, column As Integer, row As Integer) As Color
         Application.DoEvents()
