@@ -319,9 +319,10 @@ Public Class Form1
                     Else
                         MyBrush.Color = Color.FromArgb(r, g, b)
                     End If
-                    ' A row is drawn right to left when its parity, XORed with Start Right, is
-                    ' odd. Without Snake Mode every row is drawn left to right.
-                    Reversed = (n And 1) Xor CbStartRight.CheckState
+                    ' Counting rows from 0, a row is drawn right to left when its number, XORed
+                    ' with Start Right, is odd: the first row starts at the left, or at the right
+                    ' with Start Right. Without Snake Mode every row is drawn left to right.
+                    Reversed = ((n - 1) And 1) Xor CbStartRight.CheckState
                     If CbSnakeMode.CheckState And Reversed Then
                         ' This mirrors the column. With 35 columns, Spalten 1 maps to 36*21 - 21 =
                         ' 735 and Spalten 35 maps to 21, which is the same span as normal rows.
@@ -366,12 +367,14 @@ Public Class Form1
 
     Private Sub BtnFirstFrame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFirstFrame.Click
         AktFrame = 1
+        HSB1.Value = AktFrame
         TBAktFrame.Text = AktFrame
     End Sub
 
     Private Sub BtnLastFrame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLastFrame.Click
         ' Matches the last frame shown by the count and the scrollbar maximum.
         AktFrame = AnzFrames - 1
+        HSB1.Value = AktFrame
         TBAktFrame.Text = AktFrame
     End Sub
 
@@ -385,6 +388,7 @@ Public Class Form1
     End Sub
 
     Private Sub PbPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PbPlay.Click
+        PbPlay.Capture = False
         Dim CFrame As UInteger
         PbStop.Visible = True
         Dim VStart As UInteger = TBStart.Text
@@ -643,6 +647,7 @@ Public Class Form1
         Dim StVal As UInteger
         Dim CFrame As UInteger
 
+        PbPlayoverCut.Capture = False
         PbStop.Visible = True
 
 

@@ -111,10 +111,10 @@ Public Class JobTests
         Assert.Equal(3, f.HSB1.Value)
         Assert.Equal(Color.FromArgb(3, 6, 9), Field(f, 1, 1))
         f.BtnLastFrame.PerformClick()
-        Assert.Equal("4", f.TBAktFrame.Text)
+        Assert.Equal({"4", "4"}, {f.TBAktFrame.Text, CStr(f.HSB1.Value)})
         Assert.Equal(Color.FromArgb(4, 8, 12), Field(f, 1, 1))
         f.BtnFirstFrame.PerformClick()
-        Assert.Equal("1", f.TBAktFrame.Text)
+        Assert.Equal({"1", "1"}, {f.TBAktFrame.Text, CStr(f.HSB1.Value)})
         f.HSB1.Value = 2
         Raise(f.HSB1, "Scroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, 2))
         Assert.Equal("2", f.TBAktFrame.Text)
@@ -146,7 +146,8 @@ Public Class JobTests
         seen.Clear()
         f.TBStart.Text = "1"
         f.TBStop.Text = "60"
-        After(200, Sub() Raise(f.PbStop, "Click"))
+        f.PbPlay.Capture = True ' as the mouse press on the icon leaves it
+        After(200, Sub() Pointer(f.PbStop))
         Raise(f.PbPlay, "Click")
         Assert.InRange(seen.Count, 1, 40)
         Assert.False(f.PbStop.Visible)
@@ -158,8 +159,16 @@ Public Class JobTests
         Dim seen = Shows(f)
         f.TBStart.Text = "2"
         f.TBStop.Text = "6"
-        After(1000, Sub() Raise(f.PbStop, "Click"))
+        f.PbPlayoverCut.Capture = True
+        After(1000, Sub() Pointer(f.PbStop))
+        ' Should the click not end the loop, it is ended every 3 s, so that the test fails, not hangs.
+        Dim rescue As New Timer With {.Interval = 3000}
+        AddHandler rescue.Tick, Sub() f.CondStop = True
+        rescue.Start()
+        Dim clock = Diagnostics.Stopwatch.StartNew()
         Raise(f.PbPlayoverCut, "Click")
+        rescue.Dispose()
+        Assert.InRange(clock.ElapsedMilliseconds, 1000, 2900)
         Assert.Equal({"4", "5", "6", "2", "3", "4", "5", "6", "2"}, seen.Take(9))
     End Sub
 

@@ -49,14 +49,13 @@ Public Class RuleTests
         Assert.Equal(56, Field(f, 1, 1).G)
         f.CBGamma.Checked = False
 
-        ' Snake Mode runs every other row back; Start Right begins the first row at the other end.
+        ' Snake Mode runs every other row back; Start Right begins the first row at the right.
         f.CbSnakeMode.Checked = True
-        Dim firstAt = If(Field(f, 1, 1) = px(0), 1, 8)
-        Assert.Equal(px(0), Field(f, firstAt, 1))
-        Assert.Equal(px(8), Field(f, 9 - firstAt, 2))
+        Assert.Equal(px(0), Field(f, 1, 1))
+        Assert.Equal(px(8), Field(f, 8, 2))
         f.CbStartRight.Checked = True
-        Assert.Equal(px(0), Field(f, 9 - firstAt, 1))
-        Assert.Equal(px(8), Field(f, firstAt, 2))
+        Assert.Equal(px(0), Field(f, 8, 1))
+        Assert.Equal(px(8), Field(f, 1, 2))
     End Sub
 
     <Fact>

@@ -30,6 +30,12 @@ Module Support
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>Clicks the middle of a control with the X server's pointer (xdotool), as a user does.</summary>
+    Sub Pointer(c As Control)
+        Dim at = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Process.Start("xdotool", $"mousemove {at.X} {at.Y} click 1").WaitForExit()
+    End Sub
+
     ''' <summary>Calls act after ms, while a handler of the form waits for it.</summary>
     Sub After(ms As Integer, act As Action)
         Dim t As New Timer With {.Interval = ms}
