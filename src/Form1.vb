@@ -152,10 +152,7 @@ Public Class Form1
                                                 Next
 
 
-                                                ' The count shown is AnzFrames - 1, the same value
-                                                ' used for the stop frame and the scrollbar maximum
-                                                ' below.
-                                                FrameCount.Text = AnzFrames - 1
+                                                FrameCount.Text = AnzFrames
                                                 LDMXLenth.Text = Fix(DMX_Lenth / 3) * 3
                                                 Me.Update()
                                                 FsBalken.Value = ReadPos
@@ -169,7 +166,9 @@ Public Class Form1
                 End If
             End If
         Loop While ReadPos <= BytesToRead - 600
-
+        ' As in the TP2 readers, AnzFrames ends one past the last frame, so that the stop frame,
+        ' the scrollbar maximum and >| (AnzFrames - 1) are the last frame read.
+        AnzFrames = AnzFrames + 1
 
         TBStart.Text = 1
         TBStop.Text = AnzFrames - 1
@@ -200,78 +199,81 @@ Public Class Form1
         Dim FrameBuffer(DMX_Lenth / 3 * 4 * AnzFrames) As Byte
         Dim CFrame As UInteger
         Dim fs As New System.IO.FileStream(DestFilename, IO.FileMode.Create, System.IO.FileAccess.Write, IO.FileShare.Write)
-        Dim VStart As UInteger = TBStart.Text
-        Dim FrLen As UInteger
-        Dim ByteCounter As UInteger
-        Dim y As UShort
-        Dim x As UShort
-        Dim VStop As UInteger = TBStop.Text
+        Try
+            Dim VStart As UInteger = TBStart.Text
+            Dim FrLen As UInteger
+            Dim ByteCounter As UInteger
+            Dim y As UShort
+            Dim x As UShort
+            Dim VStop As UInteger = TBStop.Text
 
-        For CFrame = VStart To VStop
+            For CFrame = VStart To VStop
 
-            'Startcode einfügen und Offset 0=>3 usw.
-            ByteCounter = 0
-            For x = 1 To DMX_Lenth - 2 Step 3
-                ' The smallest of R, G and B becomes the white byte and is taken off all three.
-                ' For example (200,150,100) gives (100,50,0,100). This makes each pixel 4 bytes
-                ' instead of 3.
-                If CBSmart.Checked Then
-                    minValue = data(CFrame, x + 2)
-                    If data(CFrame, x + 1) < minValue Then minValue = data(CFrame, x + 1)
-                    If data(CFrame, x) < minValue Then minValue = data(CFrame, x)
+                'Startcode einfügen und Offset 0=>3 usw.
+                ByteCounter = 0
+                For x = 1 To DMX_Lenth - 2 Step 3
+                    ' The smallest of R, G and B becomes the white byte and is taken off all three.
+                    ' For example (200,150,100) gives (100,50,0,100). This makes each pixel 4 bytes
+                    ' instead of 3.
+                    If CBSmart.Checked Then
+                        minValue = data(CFrame, x + 2)
+                        If data(CFrame, x + 1) < minValue Then minValue = data(CFrame, x + 1)
+                        If data(CFrame, x) < minValue Then minValue = data(CFrame, x)
 
-                    FrameBuffer(ByteCounter) = data(CFrame, x) - minValue
-                    FrameBuffer(ByteCounter + 1) = data(CFrame, x + 1) - minValue
-                    FrameBuffer(ByteCounter + 2) = data(CFrame, x + 2) - minValue
-                    FrameBuffer(ByteCounter + 3) = minValue
+                        FrameBuffer(ByteCounter) = data(CFrame, x) - minValue
+                        FrameBuffer(ByteCounter + 1) = data(CFrame, x + 1) - minValue
+                        FrameBuffer(ByteCounter + 2) = data(CFrame, x + 2) - minValue
+                        FrameBuffer(ByteCounter + 3) = minValue
 
-                    ' Gamma runs after the split, so the white byte is also curved.
-                    If CbGammaOut.Checked Then
-                        FrameBuffer(ByteCounter) = Gamma(FrameBuffer(ByteCounter), HSBGammaOut.Value)
-                        FrameBuffer(ByteCounter + 1) = Gamma(FrameBuffer(ByteCounter + 1), HSBGammaOut.Value)
-                        FrameBuffer(ByteCounter + 2) = Gamma(FrameBuffer(ByteCounter + 2), HSBGammaOut.Value)
-                        FrameBuffer(ByteCounter + 3) = Gamma(FrameBuffer(ByteCounter + 3), HSBGammaOut.Value)
+                        ' Gamma runs after the split, so the white byte is also curved.
+                        If CbGammaOut.Checked Then
+                            FrameBuffer(ByteCounter) = Gamma(FrameBuffer(ByteCounter), HSBGammaOut.Value)
+                            FrameBuffer(ByteCounter + 1) = Gamma(FrameBuffer(ByteCounter + 1), HSBGammaOut.Value)
+                            FrameBuffer(ByteCounter + 2) = Gamma(FrameBuffer(ByteCounter + 2), HSBGammaOut.Value)
+                            FrameBuffer(ByteCounter + 3) = Gamma(FrameBuffer(ByteCounter + 3), HSBGammaOut.Value)
+                        End If
+
+                        ByteCounter = ByteCounter + 4
+                    Else
+                        FrameBuffer(ByteCounter) = data(CFrame, x)
+                        FrameBuffer(ByteCounter + 1) = data(CFrame, x + 1)
+                        FrameBuffer(ByteCounter + 2) = data(CFrame, x + 2)
+                        If CbGammaOut.Checked Then
+                            FrameBuffer(ByteCounter) = Gamma(FrameBuffer(ByteCounter), HSBGammaOut.Value)
+                            FrameBuffer(ByteCounter + 1) = Gamma(FrameBuffer(ByteCounter + 1), HSBGammaOut.Value)
+                            FrameBuffer(ByteCounter + 2) = Gamma(FrameBuffer(ByteCounter + 2), HSBGammaOut.Value)
+
+                        End If
+                        ByteCounter = ByteCounter + 3
                     End If
+                Next
+                ' Each frame is written as start bytes &HC9 &HDA, a 2-byte length, FrLen payload
+                ' bytes, then &H36.
+                fs.WriteByte(&HC9)
+                fs.WriteByte(&HDA)
+                FrLen = Fix(DMX_Lenth / 3) * 3
 
-                    ByteCounter = ByteCounter + 4
-                Else
-                    FrameBuffer(ByteCounter) = data(CFrame, x)
-                    FrameBuffer(ByteCounter + 1) = data(CFrame, x + 1)
-                    FrameBuffer(ByteCounter + 2) = data(CFrame, x + 2)
-                    If CbGammaOut.Checked Then
-                        FrameBuffer(ByteCounter) = Gamma(FrameBuffer(ByteCounter), HSBGammaOut.Value)
-                        FrameBuffer(ByteCounter + 1) = Gamma(FrameBuffer(ByteCounter + 1), HSBGammaOut.Value)
-                        FrameBuffer(ByteCounter + 2) = Gamma(FrameBuffer(ByteCounter + 2), HSBGammaOut.Value)
+                ' With the LED limit set to 60, FrLen is 180, and Smart RGBW turns that into 180 / 3 *
+                ' 4 = 240. A limit above the frame's pixel count cuts nothing.
+                If CBLeds.Checked AndAlso CDbl(TBLeds.Text) * 3 < FrLen Then FrLen = CDbl(TBLeds.Text) * 3
+                If CBSmart.Checked Then FrLen = FrLen / 3 * 4
+                ' The length is stored high byte first. For 240 that gives H = 0 and L = 240.
+                DMXLengthH = FrLen >> 8
+                DMXLengthL = FrLen And 255
+                fs.WriteByte(DMXLengthH)
+                fs.WriteByte(DMXLengthL)
 
-                    End If
-                    ByteCounter = ByteCounter + 3
-                End If
+                ' Only FrLen bytes go out, so pixels past the LED limit are filled in FrameBuffer but
+                ' never written.
+                For y = 0 To FrLen - 1
+                    fs.WriteByte(FrameBuffer(y))
+                Next
+
+                fs.WriteByte(&H36)
             Next
-            ' Each frame is written as start bytes &HC9 &HDA, a 2-byte length, FrLen payload
-            ' bytes, then &H36.
-            fs.WriteByte(&HC9)
-            fs.WriteByte(&HDA)
-            FrLen = Fix(DMX_Lenth / 3) * 3
-
-            ' With the LED limit set to 60, FrLen is 180, and Smart RGBW turns that into 180 / 3 *
-            ' 4 = 240.
-            If CBLeds.Checked Then FrLen = CDbl(TBLeds.Text) * 3
-            If CBSmart.Checked Then FrLen = FrLen / 3 * 4
-            ' The length is stored high byte first. For 240 that gives H = 0 and L = 240.
-            DMXLengthH = FrLen >> 8
-            DMXLengthL = FrLen And 255
-            fs.WriteByte(DMXLengthH)
-            fs.WriteByte(DMXLengthL)
-
-            ' Only FrLen bytes go out, so pixels past the LED limit are filled in FrameBuffer but
-            ' never written.
-            For y = 0 To FrLen - 1
-                fs.WriteByte(FrameBuffer(y))
-            Next
-
-            fs.WriteByte(&H36)
-        Next
-        fs.Close()
+        Finally
+            fs.Close()
+        End Try
         MsgBox("Conversion done!")
     End Sub
 
@@ -347,8 +349,9 @@ Public Class Form1
                     End If
                 Next
             End If
+            gManager.Dispose()
         End If
-
+        MyBrush.Dispose()
     End Sub
 
     Private Sub TBAktFrame_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBAktFrame.TextChanged
@@ -434,7 +437,7 @@ Public Class Form1
         GetSerialPortNames()
     End Sub
 
-    Private Sub Form1_Closeing(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Closeing(sender As System.Object, e As System.EventArgs) Handles MyBase.FormClosing
         If SerialPort1.IsOpen = True Then SerialPort1.Close()
     End Sub
 
@@ -496,7 +499,8 @@ Public Class Form1
 
                 For CFrame = VStart To VStop
                     'Prüfen ob Smart-rgbw aktiv
-                    If CBLeds.Checked Then
+                    ' A limit above the frame's pixel count cuts nothing, as in the file written.
+                    If CBLeds.Checked AndAlso CDbl(TBLeds.Text) * 3 <= DMX_Lenth Then
                         If CBSmart.Checked Then
                             DataLen = TBLeds.Text * 4
                             FrLen = DataLen
@@ -618,7 +622,12 @@ Public Class Form1
                     End If
                     FrameBuffer(ByteCounter) = &H36
                     ByteCounter = ByteCounter + 1
-                    SerialPort1.Write(FrameBuffer, 0, ByteCounter)
+                    Try
+                        SerialPort1.Write(FrameBuffer, 0, ByteCounter)
+                    Catch ex As Exception
+                        ' A port that fails (unplugged, say) ends sending as Stop does.
+                        CondStop = True
+                    End Try
 
                     ' The stop flag is checked only after a full frame has been written, so the
                     ' controller never receives a partial frame from here.
@@ -712,15 +721,19 @@ Public Class Form1
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             SrcFile.Text = ofd.FileName
             Dim iCharPosition As UShort = Len(ofd.FileName)
-            ' Walks back from the last character to the last '.' and keeps the dot, so "show.pcap"
-            ' becomes "show.TP2".
+            ' Walks back from the last character to the last '.' of the file's own name, so
+            ' "show.pcap" becomes "show.TP2"; a name without one, "show", gets ".TP2" added.
             While True
                 iCharPosition = iCharPosition - 1
                 If Mid(ofd.FileName, iCharPosition, 1) = "." Then
                     Exit While
                 End If
+                If Mid(ofd.FileName, iCharPosition, 1) = IO.Path.DirectorySeparatorChar Then
+                    iCharPosition = Len(ofd.FileName) + 1
+                    Exit While
+                End If
             End While
-            DestFilename = Mid(ofd.FileName, 1, iCharPosition) & "TP2"
+            DestFilename = Mid(ofd.FileName, 1, iCharPosition - 1) & ".TP2"
             DstFile.Text = DestFilename
         End If
     End Sub
@@ -744,12 +757,12 @@ Public Class Form1
         ' Counting starts at 1, so the array gets one spare row. Frames are stored from row 1.
         AnzFrames = 1
         Do While ReadPos < BytesToRead
-            Do While (Buffer(ReadPos) <> SeekArray(1))                                          'A s u c h e   n a c h   S t a r t c o d e
+            Do While (Buffer(ReadPos) <> SeekArray(1)) And ReadPos < BytesToRead - 1            'A s u c h e   n a c h   S t a r t c o d e
                 ReadPos = ReadPos + 1
             Loop
             ReadPos = ReadPos + 1
 
-            If Buffer(ReadPos) = SeekArray(2) Then
+            If Buffer(ReadPos) = SeekArray(2) And ReadPos + 2 < BytesToRead Then
                 ReadPos = ReadPos + 1
                 DMXLengthH = Buffer(ReadPos)  'Länge des Frames
                 DMXLengthL = Buffer(ReadPos + 1)   'Länge des Frames
@@ -757,7 +770,7 @@ Public Class Form1
                 ' Skips the two length bytes and the payload to land on where the stop byte should
                 ' be. Only frames with the stop byte there are counted.
                 ReadPos = ReadPos + (DMX_Lenth + 2)
-                If (Buffer(ReadPos) = SeekArray(3)) Then
+                If ReadPos < BytesToRead AndAlso (Buffer(ReadPos) = SeekArray(3)) Then
                     ReadPos = ReadPos + 1 'Adresse des ersten Bytes nach diesem Frame
 
                     AnzFrames = AnzFrames + 1
@@ -774,12 +787,12 @@ Public Class Form1
         ReadPos = 0
         AnzFrames = 1
         Do While ReadPos < BytesToRead
-            Do While Buffer(ReadPos) <> SeekArray(1)                                          'A s u c h e   n a c h   S t a r t c o d e
+            Do While Buffer(ReadPos) <> SeekArray(1) And ReadPos < BytesToRead - 1            'A s u c h e   n a c h   S t a r t c o d e
                 ReadPos = ReadPos + 1
             Loop
             ReadPos = ReadPos + 1
 
-            If Buffer(ReadPos) = SeekArray(2) Then
+            If Buffer(ReadPos) = SeekArray(2) And ReadPos + 2 < BytesToRead Then
                 ReadPos = ReadPos + 1
                 DMXLengthH = Buffer(ReadPos)  'Länge des Frames
                 DMXLengthL = Buffer(ReadPos + 1)   'Länge des Frames
@@ -791,6 +804,7 @@ Public Class Form1
                 ' As with the dump reader, only whole triples are copied into columns 1, 4, 7 and
                 ' so on.
                 For d = 1 To DMX_Lenth - 2 Step 3
+                    If ReadPos + 2 >= BytesToRead Then Exit For
                     data(AnzFrames, x) = Buffer(ReadPos)
                     data(AnzFrames, x + 1) = Buffer(ReadPos + 1)
                     data(AnzFrames, x + 2) = Buffer(ReadPos + 2)
@@ -848,18 +862,18 @@ Public Class Form1
         ReadPos = 0
         AnzFrames = 1
         Do While ReadPos < BytesToRead
-            Do While (Buffer(ReadPos) <> SeekArray(1))                                          'A s u c h e   n a c h   S t a r t c o d e
+            Do While (Buffer(ReadPos) <> SeekArray(1)) And ReadPos < BytesToRead - 1            'A s u c h e   n a c h   S t a r t c o d e
                 ReadPos = ReadPos + 1
             Loop
             ReadPos = ReadPos + 1
 
-            If Buffer(ReadPos) = SeekArray(2) Then
+            If Buffer(ReadPos) = SeekArray(2) And ReadPos + 2 < BytesToRead Then
                 ReadPos = ReadPos + 1
                 DMXLengthH = Buffer(ReadPos)  'Länge des Frames
                 DMXLengthL = Buffer(ReadPos + 1)   'Länge des Frames
                 DMX_Lenth = 256 * DMXLengthH + DMXLengthL
                 ReadPos = ReadPos + (DMX_Lenth + 2)
-                If (Buffer(ReadPos) = SeekArray(3)) Then
+                If ReadPos < BytesToRead AndAlso (Buffer(ReadPos) = SeekArray(3)) Then
                     ReadPos = ReadPos + 1 'Adresse des ersten Bytes nach diesem Frame
 
                     AnzFrames = AnzFrames + 1
@@ -878,12 +892,12 @@ Public Class Form1
         ReadPos = 0
         AnzFrames = 1
         Do While ReadPos < BytesToRead
-            Do While Buffer(ReadPos) <> SeekArray(1)                                          'A s u c h e   n a c h   S t a r t c o d e
+            Do While Buffer(ReadPos) <> SeekArray(1) And ReadPos < BytesToRead - 1            'A s u c h e   n a c h   S t a r t c o d e
                 ReadPos = ReadPos + 1
             Loop
             ReadPos = ReadPos + 1
 
-            If Buffer(ReadPos) = SeekArray(2) Then
+            If Buffer(ReadPos) = SeekArray(2) And ReadPos + 2 < BytesToRead Then
                 ReadPos = ReadPos + 1
                 DMXLengthH = Buffer(ReadPos)  'Länge des Frames
                 DMXLengthL = Buffer(ReadPos + 1)   'Länge des Frames
@@ -894,11 +908,12 @@ Public Class Form1
                 x = 1
                 'Add W to RGB
                 For d = 1 To DMX_Lenth - 3 Step 4
+                    If ReadPos + 3 >= BytesToRead Then Exit For
                     ' Adds white back onto each colour, the reverse of the Smart RGBW split:
-                    ' (100,50,0,100) gives (200,150,100).
-                    data(AnzFrames, x) = Buffer(ReadPos) + Buffer(ReadPos + 3)
-                    data(AnzFrames, x + 1) = Buffer(ReadPos + 1) + Buffer(ReadPos + 3)
-                    data(AnzFrames, x + 2) = Buffer(ReadPos + 2) + Buffer(ReadPos + 3)
+                    ' (100,50,0,100) gives (200,150,100). A sum above 255 stays at 255.
+                    data(AnzFrames, x) = Math.Min(255, CInt(Buffer(ReadPos)) + Buffer(ReadPos + 3))
+                    data(AnzFrames, x + 1) = Math.Min(255, CInt(Buffer(ReadPos + 1)) + Buffer(ReadPos + 3))
+                    data(AnzFrames, x + 2) = Math.Min(255, CInt(Buffer(ReadPos + 2)) + Buffer(ReadPos + 3))
                     ' The source advances 4 bytes per pixel while the stored columns advance 3.
                     ReadPos = ReadPos + 3 + 1
                     x = x + 3

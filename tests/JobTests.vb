@@ -53,9 +53,8 @@ Public Class JobTests
         Dim f = Shown()
         Dim packets = Enumerable.Range(1, 5).Select(Function(k) Bytes(510, Function(i) k * 10 + i Mod 7)).ToArray()
         Read(f, TempFile("show.pcap", ArtnetDump(packets)), f.BtnReadAn)
-        ' The last packet lies in the 600 bytes at the end that the reader leaves; the count shown
-        ' is one less than the frames read.
-        Assert.Equal("3", f.FrameCount.Text)
+        ' The last packet lies in the 600 bytes at the end that the reader leaves.
+        Assert.Equal("4", f.FrameCount.Text)
         Assert.Equal("510", f.LDMXLenth.Text)
         Assert.Equal(23, f.data(2, 4))
         Assert.Equal(Color.FromArgb(10, 11, 12), Field(f, 1, 1))
@@ -75,11 +74,13 @@ Public Class JobTests
     <Fact>
     Sub Job05_ReadTP2RGBWFileAddsWhiteOntoEachColour()
         Dim f = Shown()
-        Read(f, TempFile("show.TP2", Tpm2({100, 50, 0, 100, 10, 20, 30, 5}, {0, 0, 0, 0, 1, 1, 1, 1})), f.BtnReadTP2RGBW)
+        Read(f, TempFile("show.TP2", Tpm2({100, 50, 0, 100, 10, 20, 30, 5}, {200, 0, 0, 100, 1, 1, 1, 1})), f.BtnReadTP2RGBW)
         Assert.Equal("2", f.FrameCount.Text)
         Assert.Equal("6", f.LDMXLenth.Text)
         Assert.Equal(New Byte() {200, 150, 100, 15, 25, 35}, Enumerable.Range(1, 6).Select(Function(i) f.data(1, i)))
         Assert.Equal(2, f.data(2, 4))
+        ' Colour and white above 255 (as output gamma can write them) stay at 255.
+        Assert.Equal(New Byte() {255, 100, 100}, Enumerable.Range(1, 3).Select(Function(i) f.data(2, i)))
         Assert.Equal(Px1, Field(f, 1, 1))
     End Sub
 
@@ -183,6 +184,7 @@ Public Class JobTests
         Assert.True(f.BtnStartSend.Enabled)
         f.CBRGB.Text = "GRB"
         f.CBSmart.Checked = True
+        f.CBLeds.Checked = True ' 60 LEDs, more than the frames hold: nothing is cut
         Dim before = New FileInfo(received).Length
         After(500, Sub() f.BtnStopSend.PerformClick())
         f.BtnStartSend.PerformClick()

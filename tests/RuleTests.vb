@@ -17,6 +17,10 @@ Public Class RuleTests
         f.CBLeds.Checked = True
         f.TBLeds.Text = "1"
         Assert.Equal(Tpm2({100, 50, 0, 100}), written())
+        ' A limit above the frame's pixel count cuts nothing.
+        f.TBLeds.Text = "60"
+        Assert.Equal(Tpm2({100, 50, 0, 100, 0, 10, 20, 10}), written())
+        f.TBLeds.Text = "1"
         ' Output gamma 2.2 curves each byte, white too, after the split.
         f.CbGammaOut.Checked = True
         f.HSBGammaOut.Value = 22
