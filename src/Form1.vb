@@ -437,7 +437,7 @@ Public Class Form1
         GetSerialPortNames()
     End Sub
 
-    Private Sub Form1_Closeing(sender As System.Object, e As System.EventArgs) Handles MyBase.FormClosing
+    Private Sub Form1_FormClosing(sender As System.Object, e As System.EventArgs) Handles MyBase.FormClosing
         If SerialPort1.IsOpen = True Then SerialPort1.Close()
     End Sub
 
@@ -650,7 +650,7 @@ Public Class Form1
         CondStop = True
     End Sub
 
-    Private Sub pBPlayoverCut_Click(sender As System.Object, e As System.EventArgs) Handles PbPlayoverCut.Click
+    Private Sub PbPlayoverCut_Click(sender As System.Object, e As System.EventArgs) Handles PbPlayoverCut.Click
         Dim VStart As UInteger
         Dim VStop As UInteger
         Dim StVal As UInteger
