@@ -298,7 +298,6 @@ Public Class Form1
             n = 1
 
             FieldSize = 20               'Feldgröße = 20 Pixel
-            If FieldSize > 20 Then FieldSize = 20
 
             If TBLeds.Text <> "" Then
                 For d = 1 To DMX_Lenth - 2 Step 3
@@ -311,7 +310,6 @@ Public Class Form1
                         g = Gamma(g, HSBGamma.Value)
                         b = Gamma(b, HSBGamma.Value)
                     End If
-                    MyBrush.Color = Color.FromArgb(r, g, b)
 
                     ' Pixels past the LED limit are drawn washed out, so 200 becomes 227. d is the
                     ' first byte of a triple: with a limit of 60, d = 178 (LED 60) gives 59.33 and
@@ -344,7 +342,6 @@ Public Class Form1
                         Spalten = Spalten + 1
                     Else
                         Spalten = 1
-                        y = y + FieldSize + 1
                         n = n + 1
                     End If
                 Next
