@@ -468,7 +468,6 @@ Public Class Form1
         Dim gb As Byte
         Dim rb As Byte
         Dim FrLen As UInt16
-        Dim RGBOrder As String
 
 
         SerialPort1.PortName = CBComPorts.Text
@@ -544,10 +543,9 @@ Public Class Form1
                         gb = data(CFrame, x + 1)
                         bb = data(CFrame, x + 2)
 
-                        RGBOrder = CBRGB.Text
                         ' The reorder is applied before the white split. The white byte is the
                         ' minimum of r, g and b, so it does not depend on the order.
-                        Select Case RGBOrder
+                        Select Case CBRGB.Text
                             Case "RGB"
                                 FrameBuffer(ByteCounter) = rb
                                 FrameBuffer(ByteCounter + 1) = gb
@@ -981,10 +979,8 @@ Public Class Form1
     ''' exponents 0.3..3.0, and 10 leaves the input unchanged. For example, 128 with 22 gives 0.2195
     ''' * 255, which rounds to 56.
     ''' </summary>
-    Private Function Gamma(ByVal Input As Byte, ByVal GammaValue As Byte)
-        Dim RetValue As Byte
-        RetValue = (Input / 255) ^ (GammaValue / 10) * 255
-        Return RetValue
+    Private Function Gamma(ByVal Input As Byte, ByVal GammaValue As Byte) As Byte
+        Return (Input / 255) ^ (GammaValue / 10) * 255
     End Function
 
     Private Sub CBGamma_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBGamma.CheckedChanged
